@@ -49,33 +49,41 @@ Public Class FrmMain
             ' Opening for write under LocalMachine needs administrative rights.
             objKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Control\SecurityProviders\SCHANNEL\Protocols\PCT 1.0\Server", True)
             objKey.SetValue("Enabled", 0)
+            objKey.Close()
             ' The Client key is written only if it already exists. No key is created here.
             objKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Control\SecurityProviders\SCHANNEL\Protocols\PCT 1.0\Client", True)
             If objKey IsNot Nothing Then objKey.SetValue("Enabled", 0)
+            If objKey IsNot Nothing Then objKey.Close()
             strBody = strBody & "Protocol PCT 1.0 Disabled" & vbnewline
             blnChanges = True
         End If
         If ChkBxSSL2.Checked = False And ChkBxSSL2.Enabled Then
             objKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Control\SecurityProviders\SCHANNEL\Protocols\SSL 2.0\Server", True)
             objKey.SetValue("Enabled", 0)
+            objKey.Close()
             objKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Control\SecurityProviders\SCHANNEL\Protocols\SSL 2.0\Client", True)
             If objKey IsNot Nothing Then objKey.SetValue("Enabled", 0)
+            If objKey IsNot Nothing Then objKey.Close()
             strBody = strBody & "Protocol SSL 2.0 Disabled" & vbnewline
             blnChanges = True
         End If
         If ChkBxSSL3.Checked = False And ChkBxSSL3.Enabled Then
             objKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Control\SecurityProviders\SCHANNEL\Protocols\SSL 3.0\Server", True)
             objKey.SetValue("Enabled", 0)
+            objKey.Close()
             objKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Control\SecurityProviders\SCHANNEL\Protocols\SSL 3.0\Client", True)
             If objKey IsNot Nothing Then objKey.SetValue("Enabled", 0)
+            If objKey IsNot Nothing Then objKey.Close()
             strBody = strBody & "Protocol SSL 3.0 Disabled" & vbnewline
             blnChanges = True
         End If
         If ChkBxTLS1.Checked = False And ChkBxTLS1.Enabled Then
             objKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Control\SecurityProviders\SCHANNEL\Protocols\TLS 1.0\Server", True)
             objKey.SetValue("Enabled", 0)
+            objKey.Close()
             objKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Control\SecurityProviders\SCHANNEL\Protocols\TLS 1.0\Client", True)
             If objKey IsNot Nothing Then objKey.SetValue("Enabled", 0)
+            If objKey IsNot Nothing Then objKey.Close()
             strBody = strBody & "Protocol TLS 1.0 Disabled" & vbnewline
             blnChanges = True
         End If
@@ -83,54 +91,63 @@ Public Class FrmMain
         If ChkBxDes56x56.Checked = False And ChkBxDes56x56.Enabled Then
             objKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Control\SecurityProviders\SCHANNEL\Ciphers\DES 56/56", True)
             objKey.SetValue("Enabled", 0)
+            objKey.Close()
             strBody = strBody & "Cipher DES 56/56 Disabled" & vbnewline
             blnChanges = True
         End If
         If ChkBxNULL.Checked = False And ChkBxNULL.Enabled Then
             objKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Control\SecurityProviders\SCHANNEL\Ciphers\NULL", True)
             objKey.SetValue("Enabled", 0)
+            objKey.Close()
             strBody = strBody & "Cipher NULL Disabled" & vbnewline
             blnChanges = True
         End If
         If ChkBxRC240x128.Checked = False And ChkBxRC240x128.Enabled Then
             objKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Control\SecurityProviders\SCHANNEL\Ciphers\RC2 40/128", True)
             objKey.SetValue("Enabled", 0)
+            objKey.Close()
             strBody = strBody & "Cipher RC2 40/128 Disabled" & vbnewline
             blnChanges = True
         End If
         If ChkBxRC256x128.Checked = False And ChkBxRC256x128.Enabled Then
             objKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Control\SecurityProviders\SCHANNEL\Ciphers\RC2 56/128", True)
             objKey.SetValue("Enabled", 0)
+            objKey.Close()
             strBody = strBody & "Cipher RC2 56/128 Disabled" & vbnewline
             blnChanges = True
         End If
         If ChkBxRC2128x128.Checked = False And ChkBxRC2128x128.Enabled Then
             objKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Control\SecurityProviders\SCHANNEL\Ciphers\RC2 128/128", True)
             objKey.SetValue("Enabled", 0)
+            objKey.Close()
             strBody = strBody & "Cipher rc2 128/128 Disabled" & vbnewline
             blnChanges = True
         End If
         If ChkBxRC440x128.Checked = False And ChkBxRC440x128.Enabled Then
             objKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Control\SecurityProviders\SCHANNEL\Ciphers\RC4 40/128", True)
             objKey.SetValue("Enabled", 0)
+            objKey.Close()
             strBody = strBody & "Cipher RC4 40/128 Disabled" & vbnewline
             blnChanges = True
         End If
         If ChkBxRC456x128.Checked = False And ChkBxRC456x128.Enabled Then
             objKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Control\SecurityProviders\SCHANNEL\Ciphers\RC4 56/128", True)
             objKey.SetValue("Enabled", 0)
+            objKey.Close()
             strBody = strBody & "Cipher RC4 56/128 Disabled" & vbnewline
             blnChanges = True
         End If
         If ChkBxRC4128x128.Checked = False And ChkBxRC4128x128.Enabled Then
             objKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Control\SecurityProviders\SCHANNEL\Ciphers\RC4 128/128", True)
             objKey.SetValue("Enabled", 0)
+            objKey.Close()
             strBody = strBody & "Cipher RC4 128/128 Disabled" & vbnewline
             blnChanges = True
         End If
         If ChkBx3DES168x168.Checked = False And ChkBx3DES168x168.Enabled Then
             objKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Control\SecurityProviders\SCHANNEL\Ciphers\Triple DES 168/168", True)
             objKey.SetValue("Enabled", 0)
+            objKey.Close()
             strBody = strBody & "Cipher N3DES 168/168 Disabled" & vbnewline
             blnChanges = True
         End If
@@ -170,6 +187,7 @@ Public Class FrmMain
                 ChkBxPCT1.checked = False
                 ChkBxPCT1.enabled = False
             End If
+            objKey.Close()
         End If
         objKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(strReg & "\Protocols\SSL 2.0\Server")
         If objKey Is Nothing Then
@@ -181,6 +199,7 @@ Public Class FrmMain
                 ChkBxSSL2.checked = False
                 ChkBxSSL2.enabled = False
             End If
+            objKey.Close()
         End If
         objKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(strReg & "\Protocols\SSL 3.0\Server")
         If objKey Is Nothing Then
@@ -192,6 +211,7 @@ Public Class FrmMain
                 ChkBxSSL3.checked = False
                 ChkBxSSL3.enabled = False
             End If
+            objKey.Close()
         End If
         objKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(strReg & "\Protocols\TLS 1.0\Server")
         If objKey Is Nothing Then
@@ -203,6 +223,7 @@ Public Class FrmMain
                 ChkBxTLS1.checked = False
                 ChkBxTLS1.enabled = False
             End If
+            objKey.Close()
         End If
         objKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(strReg & "\Ciphers\DES 56/56")
         If objKey Is Nothing Then
@@ -214,6 +235,7 @@ Public Class FrmMain
                 ChkBxDes56x56.checked = False
                 ChkBxDes56x56.enabled = False
             End If
+            objKey.Close()
         End If
         objKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(strReg & "\Ciphers\NULL")
         If objKey Is Nothing Then
@@ -225,6 +247,7 @@ Public Class FrmMain
                 ChkBxNULL.checked = False
                 ChkBxNULL.enabled = False
             End If
+            objKey.Close()
         End If
         objKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(strReg & "\Ciphers\RC2 128/128")
         If objKey Is Nothing Then
@@ -236,6 +259,7 @@ Public Class FrmMain
                 ChkBxRC2128x128.checked = False
                 ChkBxRC2128x128.enabled = False
             End If
+            objKey.Close()
         End If
         objKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(strReg & "\Ciphers\RC2 40/128")
         If objKey Is Nothing Then
@@ -247,6 +271,7 @@ Public Class FrmMain
                 ChkBxRC240x128.checked = False
                 ChkBxRC240x128.enabled = False
             End If
+            objKey.Close()
         End If
         objKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(strReg & "\Ciphers\RC2 56/128")
         If objKey Is Nothing Then
@@ -258,6 +283,7 @@ Public Class FrmMain
                 ChkBxRC256x128.checked = False
                 ChkBxRC256x128.enabled = False
             End If
+            objKey.Close()
         End If
         objKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(strReg & "\Ciphers\RC4 128/128")
         If objKey Is Nothing Then
@@ -269,6 +295,7 @@ Public Class FrmMain
                 ChkBxRC4128x128.checked = False
                 ChkBxRC4128x128.enabled = False
             End If
+            objKey.Close()
         End If
         objKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(strReg & "\Ciphers\RC4 40/128")
         If objKey Is Nothing Then
@@ -280,6 +307,7 @@ Public Class FrmMain
                 ChkBxRC440x128.checked = False
                 ChkBxRC440x128.enabled = False
             End If
+            objKey.Close()
         End If
         objKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(strReg & "\Ciphers\RC4 56/128")
         If objKey Is Nothing Then
@@ -291,6 +319,7 @@ Public Class FrmMain
                 ChkBxRC456x128.checked = False
                 ChkBxRC456x128.enabled = False
             End If
+            objKey.Close()
         End If
         objKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(strReg & "\Ciphers\Triple DES 168/168")
         If objKey Is Nothing Then
@@ -302,6 +331,7 @@ Public Class FrmMain
                 ChkBx3DES168x168.checked = False
                 ChkBx3DES168x168.enabled = False
             End If
+            objKey.Close()
         End If
     End Sub
     ''' <summary>

@@ -62,6 +62,9 @@ Public Class FrmMainTests
 
         For Each strKey In {"Protocols\SSL 2.0\Server", "Protocols\SSL 2.0\Client", "Protocols\SSL 3.0\Server", "Ciphers\NULL"}
             Assert.Equal(0, Key(strKey).GetValue("Enabled"))
+            ' Closing the written key saves it to the registry's files at once, not at exit.
+            Dim strFile = IO.Path.Combine(strDir, "registry", "LocalMachine", (strSchannel & "\" & strKey).ToLower().Replace("\", "/"), "values.xml")
+            Assert.Contains(">0<", IO.File.ReadAllText(strFile))
         Next
         Assert.Equal(1, Key("Ciphers\DES 56/56").GetValue("Enabled"))
         Assert.Null(Key("Protocols\SSL 3.0\Client"))
